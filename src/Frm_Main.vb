@@ -41,6 +41,13 @@ Public Class Frm_Main
         Me.Flp_Main_Recommend.Controls.AddRange(cs)
         Me.Invoke(New DelegateSub(AddressOf CloseSplash)) '关闭欢迎屏幕
     End Sub
+    Private Sub CloseSplash()
+        Lab_Tap.Visible = False
+        Flp_Main_Recommend.Visible = True
+        Btn_Main_goOneType.Enabled = True
+        Lab_Main_goOneType.Enabled = True
+        Pic_Main_goAllType.Enabled = True
+    End Sub
     ''' <summary>
     ''' Lays out the main-panel favourites from Af.Used. Usednum ends as the index before the lowest
     ''' empty slot, or 6 if none is empty. For example, Used = {5,7,0,0,0,0,0} gives Usednum 1, and
@@ -473,7 +480,7 @@ Public Class Frm_Main
         PictureBox2.Image = My.Resources.zx_1
     End Sub
 
-    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         End
     End Sub
 
@@ -689,9 +696,9 @@ Public Class Frm_Main
 
     Private Sub Tmr_Notice_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tmr_Notice.Tick
         Try '防止公告加载没完 计时器就成了
-            ' The index cycles from 0 to UBound - 1. With UBound 3, it runs 1, 2, 0, 1 and so on.
+            ' The index cycles through every notice. With UBound 2, it runs 1, 2, 0, 1 and so on.
             ' Each notice is "text~_~link".
-            sender.tag = (sender.tag + 1) Mod UBound(Af.Notice)
+            sender.tag = (sender.tag + 1) Mod (UBound(Af.Notice) + 1)
             Lab_Main_Message.Text = Af.Notice(sender.tag).Split(New String() {"~_~"}, StringSplitOptions.None)(0)
             Lab_Main_Message.Tag = Af.Notice(sender.tag).Split(New String() {"~_~"}, StringSplitOptions.None)(1)
         Catch ex As Exception

@@ -19,7 +19,7 @@ Public Class Frm_login
     Public StrRandom As String
 
     ' 微信登陆线程
-    Dim Wechat As Threading.Thread
+    Dim Wechat As New Threading.Thread(AddressOf WechatSub)
 
     Public Declare Function SetClassLong Lib "user32" Alias "SetClassLongA" (ByVal hwnd As Integer, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
     Public Declare Function GetClassLong Lib "user32" Alias "GetClassLongA" (ByVal hwnd As Integer, ByVal nIndex As Integer) As Integer
@@ -200,7 +200,7 @@ L0:
                 Me.Lab_Message.Visible = True
 
             Case "7"
-                Username = Me.Txt_Username.Text
+                UserInfo.UserName = Username : UserInfo.PassWord = Password
                 Frm_Main.AllAllows = sux
                 Frm_Main.UserLogin(Username)
                 Password = ""
@@ -319,7 +319,7 @@ L0:
     Private Sub Tmr_WeChatRefresh_Tick(sender As System.Object, e As System.EventArgs) Handles Tmr_WeChatRefresh.Tick
         Lnk_State.Visible = Not Lnk_State.Visible
     End Sub
-    Private Sub Frm_Login_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Frm_Login_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Frm_Main.BringToFront()
     End Sub
     Private Sub Form1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown

@@ -1,0 +1,89 @@
+' The program as it joins itself: the main form on one UI thread (My.Forms is per thread), the platform
+' stand-in in this process as the proxy of every request, and helpers that raise the controls' events.
+Imports System.Net
+Imports System.Reflection
+Imports norvato
+
+Public Module Harness
+    Public ReadOnly Platform As platform.Platform
+    Public ReadOnly Dir As String = AppDomain.CurrentDomain.BaseDirectory
+    Private ui As Control
+    Private main As Frm_Main
+
+    Sub New()
+        If IO.Directory.Exists(Dir & "config") Then IO.Directory.Delete(Dir & "config", True)
+        Platform = New platform.Platform(Dir & "platform.txt", Environment.GetEnvironmentVariable("NORVATO_PFX"))
+        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", Platform.Start(0))
+        ' The thread may not touch this module's fields while its constructor runs: locals carry them.
+        Dim ready As New Threading.ManualResetEvent(False)
+        Dim c As Control = Nothing, m As Frm_Main = Nothing
+        Dim t As New Threading.Thread(Sub()
+                                          c = New Control
+                                          c.CreateControl()
+                                          m = Global.norvato.My.MyProject.Forms.Frm_Main
+                                          ready.Set()
+                                          Application.Run()
+                                      End Sub)
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        ready.WaitOne()
+        ui = c
+        main = m
+        Run(Sub() m.Show())
+        WaitFor(Function() Not m.Lab_Tap.Visible, "the list is loaded")
+    End Sub
+
+    Public ReadOnly Property Frm_Main As Frm_Main
+        Get
+            Return main
+        End Get
+    End Property
+
+    Public Sub Run(a As Action)
+        ui.Invoke(a)
+    End Sub
+
+    Public Function Run(Of T)(f As Func(Of T)) As T
+        Return CType(ui.Invoke(f), T)
+    End Function
+
+    ''' <summary>For what opens a modal window: it runs on the UI thread without waiting.</summary>
+    Public Sub Post(a As Action)
+        ui.BeginInvoke(a)
+    End Sub
+
+    Public Sub WaitFor(condition As Func(Of Boolean), what As String, Optional seconds As Integer = 30)
+        Dim until = DateTime.Now.AddSeconds(seconds)
+        Do Until Run(condition)
+            If DateTime.Now > until Then Throw New TimeoutException("waited for: " & what)
+            Threading.Thread.Sleep(100)
+        Loop
+    End Sub
+
+    ''' <summary>Raises an event of a control or component as its own On... method does.</summary>
+    Public Sub Raise(target As Object, name As String, Optional e As EventArgs = Nothing)
+        Run(Sub() target.GetType().GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing,
+                   {If(e Is Nothing, GetType(EventArgs), e.GetType())}, Nothing).Invoke(target, {If(e, EventArgs.Empty)}))
+    End Sub
+
+    Public Function Row(id As Integer) As Ctl_SoftRectanglel
+        Return Run(Function() CType(main.FlP_OneType.Controls(CStr(id)), Ctl_SoftRectanglel))
+    End Function
+
+    Public Function OpenMessageBox() As String
+        Return Run(Function() If(Global.norvato.My.MyProject.Forms.Frm_MsgBox.Visible, Global.norvato.My.MyProject.Forms.Frm_MsgBox.Label1.Text, Nothing))
+    End Function
+
+    Public Sub CloseMessageBox()
+        Run(Sub() Global.norvato.My.MyProject.Forms.Frm_MsgBox.Close())
+    End Sub
+
+    Public Sub SignedIn(allows As String, Optional user As String = "alice", Optional password As String = "secret1")
+        Run(Sub()
+                main.AllAllows = allows
+                UserInfo.UserName = user
+                UserInfo.PassWord = password
+            End Sub)
+    End Sub
+End Module
