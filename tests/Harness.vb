@@ -61,11 +61,42 @@ Public Module Harness
         Loop
     End Sub
 
-    ''' <summary>Raises an event of a control or component as its own On... method does.</summary>
-    Public Sub Raise(target As Object, name As String, Optional e As EventArgs = Nothing)
-        Run(Sub() target.GetType().GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing,
-                   {If(e Is Nothing, GetType(EventArgs), e.GetType())}, Nothing).Invoke(target, {If(e, EventArgs.Empty)}))
+    ''' <summary>Raises an event of a control or component as its own On... method does, on the UI
+    ''' thread; wait:=False for one that opens a modal window.</summary>
+    Public Sub Raise(target As Object, name As String, Optional e As EventArgs = Nothing, Optional wait As Boolean = True)
+        Dim a As Action = Sub() target.GetType().GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing,
+                              {If(e Is Nothing, GetType(EventArgs), e.GetType())}, Nothing).Invoke(target, {If(e, EventArgs.Empty)})
+        If wait Then Run(a) Else Post(a)
     End Sub
+
+    Public Function Mouse(x As Integer, y As Integer) As MouseEventArgs
+        Return New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
+    End Function
+
+    ''' <summary>The sign-in dialog's default instance; fresh:=True disposes the old one first, as a new start would.</summary>
+    Public Function Login(Optional fresh As Boolean = False) As Frm_login
+        Return Run(Function()
+                       If fresh Then Global.norvato.My.MyProject.Forms.Frm_login = Nothing
+                       Return Global.norvato.My.MyProject.Forms.Frm_login
+                   End Function)
+    End Function
+
+    ''' <summary>Shows the sign-in dialog as the program does (modal) and waits for it.</summary>
+    Public Function ShowLogin(Optional fresh As Boolean = False) As Frm_login
+        Dim l = Login(fresh)
+        Post(Sub() l.ShowDialog())
+        WaitFor(Function() l.Visible, "the sign-in dialog")
+        Return l
+    End Function
+
+    ''' <summary>Downloads a tool as a click on its icon does (its row shown) unless it is there already.</summary>
+    Public Function Downloaded(id As Integer) As Ctl_SoftRectanglel
+        Dim r = Row(id)
+        If Run(Function() r.Btn_Option.Text) = "下载" Then Run(Sub() main.Action(id))
+        WaitFor(Function() r.Btn_Option.Text = "运行", "tool " & id & " downloaded")
+        Raise(main.Pic_AllType_Back, "Click")
+        Return r
+    End Function
 
     Public Function Row(id As Integer) As Ctl_SoftRectanglel
         Return Run(Function() CType(main.FlP_OneType.Controls(CStr(id)), Ctl_SoftRectanglel))

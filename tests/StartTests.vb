@@ -6,8 +6,8 @@ Public Class StartTests
         Assert.True(IO.File.Exists(Dir & "config/Soft.ym"))
         Assert.True(IO.File.Exists(Dir & "config/Soft.ymm"))
         Run(Sub()
-                Assert.Equal(6, Frm_Main.FlP_OneType.Controls.Count)
-                Assert.Equal(6, Frm_Main.Flp_AllType.Controls.Count)
+                Assert.Equal(8, Frm_Main.FlP_OneType.Controls.Count)
+                Assert.Equal(8, Frm_Main.Flp_AllType.Controls.Count)
                 ' Recommended tools (1, 2, 3, 5) sit in the slots of their status.
                 Assert.Equal({1, 2, 3, 5}, Frm_Main.Flp_Main_Recommend.Controls.Cast(Of Ctl_SoftRecommend).Select(Function(c) c.soft.id))
                 Assert.True(Frm_Main.Flp_Main_Recommend.Visible)
@@ -24,18 +24,18 @@ Public Class StartTests
         af.Used(0) = 3
         Assert.True(af.GetDataPro())
         Assert.Equal("20170301", af.platFormVersion)
-        Assert.Equal(6, af.Count)
+        Assert.Equal(8, af.Count)
         Assert.False(af.ContainsKey(99))
         Assert.Equal("1.0", CType(af(1), AllSoft.soft).Myversion)
         Assert.Equal("2.0", CType(af(1), AllSoft.soft).version)
         Assert.Equal("0", CType(af(6), AllSoft.soft).Myversion)
         Assert.Equal("外贸辅助类软件限时免费~_~http://www.softhub.example/news/2.html", af.Notice(1))
         ' Recommended tools are numbered in list order.
-        Assert.Equal({"1", "2", "3", "0", "4", "0"}, Enumerable.Range(1, 6).Select(Function(i) CType(af(i), AllSoft.soft).status))
+        Assert.Equal({"1", "2", "3", "0", "4", "0", "0", "0"}, Enumerable.Range(1, 8).Select(Function(i) CType(af(i), AllSoft.soft).status))
 
         Dim back As New AllSoft
         back.Read()
-        Assert.Equal(6, back.Count)
+        Assert.Equal(8, back.Count)
         Assert.Equal("1.0", CType(back(1), AllSoft.soft).Myversion)
         Assert.Equal(3, back.Used(0))
     End Sub
