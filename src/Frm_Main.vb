@@ -309,11 +309,11 @@ Public Class Frm_Main
         Else
             sender.left = ((sender.left - PicLft) \ 103) * 103 + PicLft
         End If
-        ' Each slot takes the Tag of the icon whose left edge sits exactly on it. A slot with no
-        ' icon there keeps its previous value.
+        ' Each slot takes the Tag of the shown icon whose left edge sits exactly on it. A slot with
+        ' no shown icon there keeps its previous value.
         For i As Integer = 0 To 6
             For j As Integer = 0 To 6
-                If Pic(j).Left = i * 103 + PicLft Then
+                If Pic(j).Visible AndAlso Pic(j).Left = i * 103 + PicLft Then
                     Af.Used(i) = Pic(j).Tag
                 End If
             Next

@@ -67,6 +67,9 @@ Public Module Harness
         Dim a As Action = Sub() target.GetType().GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing,
                               {If(e Is Nothing, GetType(EventArgs), e.GetType())}, Nothing).Invoke(target, {If(e, EventArgs.Empty)})
         If wait Then Run(a) Else Post(a)
+        ' Mono's PictureBox refuses a new ImageLocation while it still loads the last one: let the
+        ' icons that the event set load, as they do between a user's clicks.
+        Threading.Thread.Sleep(300)
     End Sub
 
     Public Function Mouse(x As Integer, y As Integer) As MouseEventArgs

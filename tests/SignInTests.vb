@@ -23,6 +23,7 @@ Public Class SignInTests
 
         Platform.Buy("alice", "3")
         Raise(Frm_Main.Btn_Main_goOneType, "Click")
+        Raise(Frm_Main.Pic_推荐软件, "Click")
         Run(Sub()
                 l.Txt_Username.Text = "alice"
                 l.Txt_Password.Text = "secret1"
