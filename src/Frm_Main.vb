@@ -494,7 +494,7 @@ Public Class Frm_Main
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         Af.Sava() '保存信息
-        Application.Exit()
+        Me.Close()
     End Sub
 
     Private Sub PictureBox1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseEnter

@@ -210,7 +210,7 @@ L0:
                 Else
                     Frm_Main.Af.Password = ""
                 End If
-                Me.Hide()
+                Me.Close()
                 If Wechat.IsAlive Then
                     Wechat.Abort()
                 End If
@@ -495,7 +495,7 @@ L0:
                 If Wechat.IsAlive Then
                     Wechat.Abort()
                 End If
-                Me.Hide()
+                Me.Close()
 
             Case "timeout"
                 Me.Lnk_State.Text = "超时刷新中!"

@@ -31,6 +31,7 @@ Public Class SignInTests
             End Sub)
         Raise(l, "KeyDown", New KeyEventArgs(Keys.Enter))
         Assert.False(Run(Function() l.Visible))
+        Assert.True(Run(Function() Frm_Main.Enabled))
         Assert.Equal("当前用户：alice", Run(Function() Frm_Main.Lab_UserName.Text))
         Assert.Equal("7|<3>", Run(Function() Frm_Main.AllAllows))
         ' The bought tool carries the authorised mark; a paid tool not bought carries none.
@@ -75,6 +76,7 @@ Public Class SignInTests
         scene = Run(Function() l.StrRandom)
         Scan(scene, "alice")
         WaitFor(Function() Not l.Visible, "signed in")
+        Assert.True(Run(Function() Frm_Main.Enabled))
         Assert.Equal("当前用户：alice", Run(Function() Frm_Main.Lab_UserName.Text))
         Assert.Equal({"alice", ""}, {UserInfo.UserName, UserInfo.PassWord})
         Assert.StartsWith("islogin|alice|", Run(Function() Frm_Main.AllAllows))
