@@ -1,3 +1,4 @@
+Imports System.Net
 Imports norvato
 
 Public Class StartTests
@@ -38,5 +39,25 @@ Public Class StartTests
         Assert.Equal(8, back.Count)
         Assert.Equal("1.0", CType(back(1), AllSoft.soft).Myversion)
         Assert.Equal(3, back.Used(0))
+    End Sub
+
+    <Fact>
+    Public Sub GetData_ShowsTheErrorAndFetchesAgainWhenItIsClosed()
+        Dim af As New AllSoft
+        Dim over As New Threading.ManualResetEvent(False)
+        AddHandler af.GetOver, Sub() over.Set()
+        Dim proxy = WebRequest.DefaultWebProxy
+        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", 9)
+        af.GetData()
+        Dim box As Form = Nothing
+        WaitFor(Function()
+                    box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                    Return box IsNot Nothing
+                End Function, "the error's message box")
+        WebRequest.DefaultWebProxy = proxy
+        Assert.False(over.WaitOne(0))
+        box.Invoke(Sub() box.Close())
+        Assert.True(over.WaitOne(30000))
+        Assert.Equal(8, af.Count)
     End Sub
 End Class
