@@ -17,9 +17,7 @@ Public Class FavouritesTests
     Public Sub Manage_AsksForSignIn_FiltersAddsRemovesAndLaysOut()
         SignedIn("")
         Raise(Frm_Main.Pic_Main_goAllType, "Click", wait:=False)
-        Dim l = Login()
-        WaitFor(Function() l.Visible, "the sign-in dialog")
-        Run(Sub() l.Close())
+        CloseSignIn()
 
         SignedIn("7|<2>")
         Lay()
@@ -31,7 +29,7 @@ Public Class FavouritesTests
         Assert.Equal(8, VisibleSquares().Length)
 
         ' Each click fills the first empty slot; with all seven full the oldest is dropped.
-        For id = 1 To 8
+        For Each id In Enumerable.Range(1, 8)
             Raise(Run(Function() CType(Frm_Main.Flp_AllType.Controls(CStr(id)), Ctl_SoftSquare).Pic_Icon), "Click")
         Next
         Assert.Equal({2, 3, 4, 5, 6, 7, 8}, Used())

@@ -92,6 +92,13 @@ Public Module Harness
         Return l
     End Function
 
+    ''' <summary>Waits for the sign-in dialog that an event opened, and closes it.</summary>
+    Public Sub CloseSignIn()
+        Dim l = Login()
+        WaitFor(Function() l.Visible, "the sign-in dialog")
+        Run(Sub() l.Close())
+    End Sub
+
     ''' <summary>Downloads a tool as a click on its icon does (its row shown) unless it is there already.</summary>
     Public Function Downloaded(id As Integer) As Ctl_SoftRectanglel
         Dim r = Row(id)

@@ -18,9 +18,7 @@ Public Class ToolRowTests
         Dim free = Downloaded(4), paid = Downloaded(2)
         SignedIn("")
         Raise(free.Btn_Option, "Click", wait:=False)
-        Dim l = Login()
-        WaitFor(Function() l.Visible, "the sign-in dialog")
-        Run(Sub() l.Close())
+        CloseSignIn()
 
         SignedIn("7|")
         IO.File.Delete(Tool(4, "args.txt"))

@@ -43,9 +43,7 @@ Public Class WindowTests
         Assert.Equal("您需要购买该软件授权才可运行!", OpenMessageBox())
         CloseMessageBox()
         CopyData("5||1", wait:=False)
-        Dim l = Login()
-        WaitFor(Function() l.Visible, "the sign-in dialog")
-        Run(Sub() l.Close())
+        CloseSignIn()
     End Sub
 
     <Fact>
