@@ -115,7 +115,7 @@ Public Class Platform
     End Function
 
     ''' <summary>The answer to a request: a String (sent as UTF-8), bytes, or Nothing for 404.</summary>
-    Public Function Answer(path As String, q As Specialized.NameValueCollection, body As String) As Object
+    Private Function Answer(path As String, q As Specialized.NameValueCollection, body As String) As Object
         Select Case path
             Case "/api/platform.php"
                 Return Version & "^_^" & String.Concat(Tools.Select(Function(t) String.Join("||", t(1), t(2), t(3),
