@@ -16,10 +16,10 @@ Imports System.Threading
 Imports System.Web
 
 Public Class Platform
-    Public Version As String
-    Public Tools As New List(Of String())
-    Public Users As New Dictionary(Of String, String())
-    Public Notices As New List(Of String)
+    Private Version As String
+    Private ReadOnly Tools As New List(Of String())
+    Private ReadOnly Users As New Dictionary(Of String, String())
+    Private ReadOnly Notices As New List(Of String)
     Public SceneSeconds As Integer = 120
     Private ReadOnly bought As New Dictionary(Of String, String)
     Private ReadOnly scenes As New Dictionary(Of String, Scene)
