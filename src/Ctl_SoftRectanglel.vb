@@ -78,7 +78,7 @@ Public Class Ctl_SoftRectanglel
                 ElseIf Frm_Main.AllAllows.IndexOf("<" & soft.id & ">") <> -1 Or soft.isfree = "yes" Then
                     Dim sl As String = MyFunction.config & soft.id & "\" & soft.soft_name & ".exe"
                     If System.IO.File.Exists(sl) Then
-                        Shell(sl & " " & UserInfo.UserName & IIf(UserInfo.PassWord = "", "", "||" & UserInfo.PassWord), , False)
+                        Shell("""" & sl & """ " & UserInfo.UserName & IIf(UserInfo.PassWord = "", "", "||" & UserInfo.PassWord), , False)
                     Else
                         Btn_Option.Text = "下载"
                         Frm_MsgBox.Show("程序不存在,请重新下载!", "下载", AddressOf Action)
@@ -119,12 +119,18 @@ Public Class Ctl_SoftRectanglel
     '下载事件          
     Private Sub ShowDownProgress(sender As Object, e As System.Net.DownloadProgressChangedEventArgs) Handles myWebClient.DownloadProgressChanged
         Pic_Progress.Width = CInt(e.BytesReceived * 625 / e.TotalBytesToReceive) '下载进度条
-        If e.BytesReceived = e.TotalBytesToReceive And Pic_Progress.Visible = True Then '下载完成
+    End Sub
+    Private Sub DownloadCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles myWebClient.DownloadFileCompleted
+        If e.Error Is Nothing And Pic_Progress.Visible = True Then '下载完成
             Pic_Progress.Visible = False '隐藏下载进度条
             Threading.Thread.Sleep(200)
             Unzip(MyFunction.config & soft.id & ".ym")
             soft.Myversion = soft.version
             Btn_Option.Text = "运行"
+        ElseIf Pic_Progress.Visible = True Then '下载失败
+            Pic_Progress.Visible = False
+            Btn_Option.Text = "下载"
+            Frm_MsgBox.Show("服务器返回异常,请联系管理员", "确定", Sub() myWebClient.Dispose())
         End If
     End Sub
 
@@ -149,11 +155,21 @@ Public Class Ctl_SoftRectanglel
     '写出object
     Private Function ByteArrayToObject(arrBytes() As Byte) As Object
         Dim ms As New MemoryStream()
-        Dim binForm As New BinaryFormatter()
+        Dim binForm As New BinaryFormatter() With {.Binder = New ZipBinder}
         ms.Write(arrBytes, 0, arrBytes.Length)
         ms.Seek(0, SeekOrigin.Begin)
         ByteArrayToObject = binForm.Deserialize(ms)
     End Function
+    '安装包只还原 Mod_Zip 的类型
+    Private Class ZipBinder
+        Inherits Runtime.Serialization.SerializationBinder
+        Public Overrides Function BindToType(assemblyName As String, typeName As String) As Type
+            For Each t In {GetType(List(Of Mod_Zip.Father)), GetType(Mod_Zip.Father()), GetType(Mod_Zip.Father), GetType(Mod_Zip.Sun_Dir), GetType(Mod_Zip.Sun_File)}
+                If t.FullName = typeName Then Return t
+            Next
+            Throw New Runtime.Serialization.SerializationException(typeName)
+        End Function
+    End Class
     
 
     Private Sub Btn_Option_TextChanged(ByVal sender As System.Windows.Forms.Button, ByVal e As System.EventArgs) Handles Btn_Option.TextChanged

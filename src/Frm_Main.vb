@@ -663,11 +663,11 @@ Public Class Frm_Main
     End Sub
 
     Private Sub PictureBox15_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_TrackInOne.MouseEnter, Pic_AllType_Track.MouseEnter
-        Pic_AllType_Track.Image = My.Resources._2
+        sender.Image = My.Resources._2
     End Sub
 
     Private Sub PictureBox15_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_TrackInOne.MouseLeave, Pic_AllType_Track.MouseLeave
-        Pic_AllType_Track.Image = My.Resources._1
+        sender.Image = My.Resources._1
     End Sub
 
     Private Sub Lab_UserName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_UserName.Click

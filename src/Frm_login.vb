@@ -75,7 +75,7 @@ Public Class Frm_login
             If Bytes(I) < &H80 Then
                 I = I + 1
                 B = B + 1
-            ElseIf (Bytes(I) And &HE0) = &HC0 And (Bytes(I + 1) And &HC0) = &H80 Then
+            ElseIf I + 1 < Bound AndAlso ((Bytes(I) And &HE0) = &HC0 And (Bytes(I + 1) And &HC0) = &H80) Then
                 I = I + 2
             ElseIf I + 2 < Bound AndAlso ((Bytes(I) And &HF0) = &HE0 _
                 And (Bytes(I + 1) And &HC0) = &H80 And (Bytes(I + 2) And &HC0) = &H80) Then
@@ -181,7 +181,7 @@ L0:
         Dim sux As String
         Dim url As String
 
-        url = "http://www.softplatform.example/api/softlogin.php?UserName=" & Uri.EscapeDataString(Username) & "&Password=" & Uri.EscapeDataString(Password) & "&step=1&MachineCode=" & MacCode & "&Version=" & ves
+        url = "https://www.softplatform.example/api/softlogin.php?UserName=" & Uri.EscapeDataString(Username) & "&Password=" & Uri.EscapeDataString(Password) & "&step=1&MachineCode=" & MacCode & "&Version=" & ves
 
         sux = gethtml(url)
 
@@ -299,7 +299,7 @@ L0:
         Try
             UserInfo.UserName = Trim(Txt_Username.Text)
             UserInfo.PassWord = Trim(Txt_Password.Text)
-            If UserInfo.UserName = "" Or UserInfo.PassWord = "" Then
+            If UserInfo.UserName = "" Or UserInfo.PassWord = "" Or UserInfo.UserName = "请输入用户名" Or UserInfo.PassWord = "请输入密码" Then
                 Me.Lab_Message.Text = "请填写完整再提交"
                 Me.Lab_Message.Visible = True
 

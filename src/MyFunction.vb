@@ -33,8 +33,8 @@ Module MyFunction
     End Function
 
     Public Sub TestSetting()
-        ' Clears the key first, so the box shows only this write, or "fail".
-        Call DeleteSetting("prirezo")
+        ' Clears the key first when it is there, so the box shows only this write, or "fail".
+        If GetAllSettings("prirezo", "setting") IsNot Nothing Then Call DeleteSetting("prirezo")
         Call SaveSetting("prirezo", "setting", "path", "test111111111111111111")
         MsgBox(GetSetting("prirezo", "setting", "path", "fail"))
 

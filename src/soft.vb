@@ -33,13 +33,13 @@ Public Class AllSoft
         Dim tmp As String
         tmp = UserName & "|" & Password & "|" & Used(0) & "|" & Used(1) & "|" & Used(2) & "|" & Used(3) & "|" & Used(4) & "|" & Used(5) & "|" & Used(6)
         File.WriteAllBytes(config + "Soft.ym", SoftOutput)
-        File.WriteAllBytes(config + "Soft.ymm", System.Text.Encoding.ASCII.GetBytes(tmp))
+        File.WriteAllBytes(config + "Soft.ymm", System.Text.Encoding.UTF8.GetBytes(tmp))
 
     End Sub
     Public Sub Read()
         If File.Exists(config + "Soft.ym") Then Call softInput(File.ReadAllBytes(config + "Soft.ym"))
         If File.Exists(config + "Soft.ymm") Then
-            Dim tmp = Split(New String(System.Text.Encoding.ASCII.GetChars(File.ReadAllBytes(config + "Soft.ymm"))), "|")
+            Dim tmp = Split(New String(System.Text.Encoding.UTF8.GetChars(File.ReadAllBytes(config + "Soft.ymm"))), "|")
             UserName = tmp(0)
             Password = tmp(1)
             Used(0) = CInt(tmp(2))

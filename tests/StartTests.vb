@@ -23,6 +23,7 @@ Public Class StartTests
         known.Myversion = "1.0"
         Dim gone As New AllSoft.soft("99||旧工具||1.0||link||SEO类软件||no||d||pic||no||no", af)
         af.Used(0) = 3
+        af.UserName = "王五"
         Assert.True(af.GetDataPro())
         Assert.Equal("20170301", af.platFormVersion)
         Assert.Equal(8, af.Count)
@@ -39,6 +40,7 @@ Public Class StartTests
         Assert.Equal(8, back.Count)
         Assert.Equal("1.0", CType(back(1), AllSoft.soft).Myversion)
         Assert.Equal(3, back.Used(0))
+        Assert.Equal("王五", back.UserName)
     End Sub
 
     <Fact>

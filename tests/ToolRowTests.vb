@@ -5,12 +5,32 @@ Public Class ToolRowTests
         Return Dir & "config/" & id & "/" & file
     End Function
 
+    ''' <summary>A row of its own in a window of its own, as the next start would show the tool.</summary>
+    Private Function Shown(soft As AllSoft.soft) As Ctl_SoftRectanglel
+        Return Run(Function()
+                       Dim f As New Form
+                       Dim c As New Ctl_SoftRectanglel(soft)
+                       f.Controls.Add(c)
+                       f.Show()
+                       Return c
+                   End Function)
+    End Function
+
     <Fact>
     Public Sub Download_UnpacksIntoItsFolderAndTurnsToRun()
         Dim r = Downloaded(4)
         Assert.True(IO.File.Exists(Tool(4, "社群推广.exe")))
         Assert.False(IO.File.Exists(Dir & "config/4.ym"))
         Assert.Equal("3.1", Run(Function() r.soft.Myversion))
+
+        ' A package the platform does not have: the row turns back to 下载 with the server's error.
+        r = Shown(New AllSoft.soft("9||无包||1.0||http://platform.example/packages/none||SEO类软件||no||d||pic||yes||no", New AllSoft))
+        Raise(r.Btn_Option, "Click")
+        WaitFor(Function() r.Btn_Option.Text = "下载", "the failed download")
+        Assert.False(Run(Function() r.Pic_Progress.Visible))
+        Assert.Equal("服务器返回异常,请联系管理员", OpenMessageBox())
+        CloseMessageBox()
+        Run(Sub() r.FindForm().Close())
     End Sub
 
     <Fact>
@@ -56,14 +76,8 @@ Public Class ToolRowTests
     Public Sub Update_ShowsWhenThePlatformIsNewerAndDownloadsAgain()
         Dim soft = Downloaded(1).soft
         ' As at the next start, when the list names a newer version.
-        Dim r = Run(Function()
-                        soft.version = "2.1"
-                        Dim f As New Form
-                        Dim c As New Ctl_SoftRectanglel(soft)
-                        f.Controls.Add(c)
-                        f.Show()
-                        Return c
-                    End Function)
+        Run(Sub() soft.version = "2.1")
+        Dim r = Shown(soft)
         Assert.True(Run(Function() r.Btn_Option.Text = "运行" AndAlso r.Btn_Update.Visible))
         Raise(r.Btn_Update, "Click")
         Assert.Equal("请注意导出已有数据!", OpenMessageBox())

@@ -1,8 +1,8 @@
 ' Stand-in for the platform's servers, which this machine cannot reach. It listens on 127.0.0.1 as the
 ' HTTP proxy that http_proxy names and answers every host by the path asked: the tool list, packages,
-' icons, the account sign-in, and a plain stand-in of the WeChat sign-in service (its https hosts
-' through CONNECT). Every answer is computed from platform.txt and the request. Purchases: it answers
-' unpaid; only a caller in its own process (a test) may mark a tool bought with Buy.
+' icons, the account sign-in (over https only), and a plain stand-in of the WeChat sign-in service;
+' https hosts through CONNECT. Every answer is computed from platform.txt and the request. Purchases:
+' it answers unpaid; only a caller in its own process (a test) may mark a tool bought with Buy.
 Imports System.Drawing
 Imports System.IO
 Imports System.Net
@@ -90,7 +90,7 @@ Public Class Platform
                 Dim url As New Uri(New Uri("http://localhost/"), request(1))
                 Dim answer As Object
                 SyncLock Me
-                    answer = Me.Answer(url.AbsolutePath, HttpUtility.ParseQueryString(url.Query), Encoding.UTF8.GetString(body))
+                    answer = Me.Answer(url.AbsolutePath, HttpUtility.ParseQueryString(url.Query), Encoding.UTF8.GetString(body), TypeOf s Is SslStream)
                 End SyncLock
                 Dim data As Byte() = If(TypeOf answer Is String, Encoding.UTF8.GetBytes(CStr(answer)), CType(answer, Byte()))
                 Dim reply = Encoding.ASCII.GetBytes(If(answer Is Nothing, "HTTP/1.1 404 Not Found", "HTTP/1.1 200 OK") & vbCrLf &
@@ -115,13 +115,14 @@ Public Class Platform
     End Function
 
     ''' <summary>The answer to a request: a String (sent as UTF-8), bytes, or Nothing for 404.</summary>
-    Private Function Answer(path As String, q As Specialized.NameValueCollection, body As String) As Object
+    Private Function Answer(path As String, q As Specialized.NameValueCollection, body As String, secure As Boolean) As Object
         Select Case path
             Case "/api/platform.php"
                 Return Version & "^_^" & String.Concat(Tools.Select(Function(t) String.Join("||", t(1), t(2), t(3),
                     "http://platform.example/packages/" & t(1), t(4), t(5), t(6), "http://platform.example/icons/" & t(1) & ".png", t(7), t(8)) & ">.<")) &
                     "^_^" & String.Join("||", Notices)
             Case "/api/softlogin.php"
+                If Not secure Then Return Nothing
                 Dim u As String() = Nothing
                 If Not Users.TryGetValue(q("UserName"), u) OrElse u(2) <> q("Password") Then Return "1"
                 Return State(u, "3", "4", "7|" & Ids(u(1)))
