@@ -51,8 +51,12 @@ Public Class FavouritesTests
     <Fact>
     Public Sub MainPanel_DragReordersAndAClickRunsTheTool()
         SignedIn("7|")
-        Lay(7, 5, 6)
+        Lay(7, 5, 6, 8)
         Raise(Frm_Main.Pic_Main_goAllType, "Click")
+        Raise(Frm_Main.Pic_AllType_Back, "Click")
+        ' One removed and the panel laid out again: its icon is hidden where it was, Tag and all.
+        Raise(Frm_Main.Pic_Main_goAllType, "Click")
+        Raise(Frm_Main.Pic_sub3, "Click")
         Raise(Frm_Main.Pic_AllType_Back, "Click")
         Dim first = Run(Function() Frm_Main.Pic(0))
         ' Dragged from slot 0 to the right of slot 2: the others slide left, it snaps to slot 2.
