@@ -123,7 +123,6 @@ Public Class Ctl_SoftRectanglel
     Private Sub DownloadCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles myWebClient.DownloadFileCompleted
         If e.Error Is Nothing And Pic_Progress.Visible = True Then '下载完成
             Pic_Progress.Visible = False '隐藏下载进度条
-            Threading.Thread.Sleep(200)
             Unzip(MyFunction.config & soft.id & ".ym")
             soft.Myversion = soft.version
             Btn_Option.Text = "运行"
