@@ -137,15 +137,15 @@ Public Class Ctl_SoftRectanglel
     Private Sub Unzip(ByVal Path As String)
         If Not File.Exists(Path) Then Exit Sub
         If Not Directory.Exists(Path.Replace(".ym", "\")) Then Directory.CreateDirectory(Path.Replace(".ym", "\"))
-        Dim AllSoft = CType(ByteArrayToObject(File.ReadAllBytes(Path)), List(Of Mod_Zip.Father))
+        Dim entries = CType(ByteArrayToObject(File.ReadAllBytes(Path)), List(Of Mod_Zip.Father))
         Path = Path.Replace(".ym", "\")
-        For i As Integer = 0 To AllSoft.Count - 1
-            Dim soft = AllSoft(i)
-            If soft.isFile Then
-                Dim soft_file = CType(soft, Mod_Zip.Sun_File)
-                File.WriteAllBytes(Path & soft_file.Name, soft_file.data)
+        For i As Integer = 0 To entries.Count - 1
+            Dim entry = entries(i)
+            If entry.isFile Then
+                Dim fileEntry = CType(entry, Mod_Zip.Sun_File)
+                File.WriteAllBytes(Path & fileEntry.Name, fileEntry.data)
             Else
-                If Not Directory.Exists(Path & soft.Name) Then Directory.CreateDirectory(Path & soft.Name)
+                If Not Directory.Exists(Path & entry.Name) Then Directory.CreateDirectory(Path & entry.Name)
             End If
         Next
         File.Delete(Path.Substring(0, Path.Length - 1) & ".ym")

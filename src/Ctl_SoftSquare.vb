@@ -35,7 +35,7 @@ Public Class Ctl_SoftSquare
             End If
 
         Next
-        Frm_Main.Filtert_All()
+        Frm_Main.Filter_All()
     End Sub
 
     Private Sub Lab_Name_MouseEnter(sender As Object, e As EventArgs) Handles Lab_Name.MouseEnter

@@ -32,7 +32,7 @@ Partial Class Frm_Main
         Me.Lab_Main_Recommend = New System.Windows.Forms.Label()
         Me.Lab_Main_goOneType = New System.Windows.Forms.Label()
         Me.Lab_PleaseLogin = New System.Windows.Forms.Label()
-        Me.Tmr_CalcPostion = New System.Windows.Forms.Timer(Me.components)
+        Me.Tmr_CalcPosition = New System.Windows.Forms.Timer(Me.components)
         Me.Pnl_OneType = New System.Windows.Forms.Panel()
         Me.Pic_TrackInOne = New System.Windows.Forms.PictureBox()
         Me.Pic_TrackWay = New System.Windows.Forms.PictureBox()
@@ -209,9 +209,9 @@ Partial Class Frm_Main
         Me.Lab_PleaseLogin.TabIndex = 18
         Me.Lab_PleaseLogin.Text = "请登录后管理常用软件..."
         '
-        'Tmr_CalcPostion
+        'Tmr_CalcPosition
         '
-        Me.Tmr_CalcPostion.Interval = 50
+        Me.Tmr_CalcPosition.Interval = 50
         '
         'Pnl_OneType
         '
@@ -840,7 +840,7 @@ Partial Class Frm_Main
     Friend WithEvents Lab_Main_Recommend As System.Windows.Forms.Label
     Friend WithEvents Lab_Main_goOneType As System.Windows.Forms.Label
     Friend WithEvents Lab_PleaseLogin As System.Windows.Forms.Label
-    Friend WithEvents Tmr_CalcPostion As System.Windows.Forms.Timer
+    Friend WithEvents Tmr_CalcPosition As System.Windows.Forms.Timer
     Friend WithEvents Pnl_OneType As System.Windows.Forms.Panel
     Friend WithEvents Pic_推荐软件 As System.Windows.Forms.PictureBox
     Friend WithEvents Pic_外贸软件 As System.Windows.Forms.PictureBox

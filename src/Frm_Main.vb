@@ -53,7 +53,7 @@ Public Class Frm_Main
     ''' empty slot, or 6 if none is empty. For example, Used = {5,7,0,0,0,0,0} gives Usednum 1, and
     ''' an empty slot 0 gives -1, so the drag loops then do nothing.
     ''' </summary>
-    Private Sub Filtert_Main() '主面板分配管理常用
+    Private Sub Filter_Main() '主面板分配管理常用
         Usednum = 6
         For i As Integer = 6 To 0 Step -1
             If Af.Used(i) = 0 Then '判断管理时是否已有空缺
@@ -72,28 +72,28 @@ Public Class Frm_Main
     ''' Shows the tools that match the filter and are not already favourites, and copies each
     ''' favourite's icon to its slot in the favourites bar.
     ''' </summary>
-    Public Sub Filtert_All()
+    Public Sub Filter_All()
         Dim m As Integer
-        Dim sra As Ctl_SoftSquare
+        Dim square As Ctl_SoftSquare
         Dim j As Integer
         Debug.Print("授权信息:" & AllAllows & "授权完成")
-        Dim Repled As Boolean = True
+        Dim available As Boolean = True
         For i As Integer = 0 To Flp_AllType.Controls.Count - 1 '遍历所有软件面板
-            sra = Flp_AllType.Controls(i)
+            square = Flp_AllType.Controls(i)
             For j = 0 To 6
-                If Af.Used(j) = sra.soft.id Then
-                    Repled = False
+                If Af.Used(j) = square.soft.id Then
+                    available = False
                     m = j
                 End If
             Next
             ' AllAllows is matched on "<" & Name & ">" markers, and a nonzero InStr position
-            ' counts as authorised. Repled is False for any tool already in Af.Used, which hides
+            ' counts as authorised. available is False for any tool already in Af.Used, which hides
             ' it in both modes.
-            Flp_AllType.Controls(i).Visible = ((Me.isAll Or InStr(Me.AllAllows, "<" & sra.Name & ">")) And Repled) '显示全部或已授权且不在常用中的软件
-            Debug.Print(Me.AllAllows & "--" & InStr(Me.AllAllows, "<" & sra.Name & ">") & "--" & sra.Name)
-            If Not Repled Then
-                Pic_Used(m).ImageLocation = sra.Pic_Icon.ImageLocation '更新管理常用图片
-                Repled = True
+            Flp_AllType.Controls(i).Visible = ((Me.isAll Or InStr(Me.AllAllows, "<" & square.Name & ">")) And available) '显示全部或已授权且不在常用中的软件
+            Debug.Print(Me.AllAllows & "--" & InStr(Me.AllAllows, "<" & square.Name & ">") & "--" & square.Name)
+            If Not available Then
+                Pic_Used(m).ImageLocation = square.Pic_Icon.ImageLocation '更新管理常用图片
+                available = True
             End If
         Next
         ' Empty slots get the placeholder image, and their delete button is hidden so an empty
@@ -245,7 +245,7 @@ Public Class Frm_Main
                 End If
             End If
         Next
-        Filtert_All()
+        Filter_All()
     End Sub
     Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles MyBase.MouseDown
         If e.Button = MouseButtons.Left Then
@@ -258,11 +258,11 @@ Public Class Frm_Main
         ' Moves the borderless form by the mouse offset from the press point. Moves of 1 pixel or
         ' less are ignored.
         If e.Button = MouseButtons.Left Then
-            Dim ptNewLocaiton As Point = Me.Location
+            Dim ptNewLocation As Point = Me.Location
             Dim dx As Integer = e.X - m_ptDragStart.X
             Dim dy As Integer = e.Y - m_ptDragStart.Y
             If (Math.Abs(dx) > 1 OrElse Math.Abs(dy) > 1) Then
-                Me.Location = New Point(ptNewLocaiton.X + dx, ptNewLocaiton.Y + dy)
+                Me.Location = New Point(ptNewLocation.X + dx, ptNewLocation.Y + dy)
             End If
         End If
     End Sub
@@ -272,9 +272,9 @@ Public Class Frm_Main
     ''' </summary>
     Public Sub Pic_MouseDown(ByVal sender As PictureBox, ByVal e As MouseEventArgs)
         sender.Cursor = Cursors.NoMoveHoriz
-        MousX = e.X
+        MouseX = e.X
         CurPs = sender.Left
-        MovBoll = True
+        IsMoving = True
         sender.BringToFront()
         For i As Integer = 0 To Usednum
             PicLeft(i) = Pic(i).Left
@@ -282,11 +282,11 @@ Public Class Frm_Main
         senderTemp = sender
         ' Re-runs calcPosition every 50 ms during the drag. senderTemp carries the dragged icon to
         ' the tick handler.
-        Tmr_CalcPostion.Enabled = True
+        Tmr_CalcPosition.Enabled = True
     End Sub
     Private Sub Pic_MouseMove(ByVal sender As PictureBox, ByVal e As MouseEventArgs)
-        If MovBoll Then
-            sender.Left = sender.Left - MousX + e.X
+        If IsMoving Then
+            sender.Left = sender.Left - MouseX + e.X
         End If
     End Sub
     ''' <summary>
@@ -295,8 +295,8 @@ Public Class Frm_Main
     ''' </summary>
     Private Sub Pic_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
         sender.Cursor = Cursors.Hand
-        MovBoll = False
-        Tmr_CalcPostion.Enabled = False
+        IsMoving = False
+        Tmr_CalcPosition.Enabled = False
         ' Runs one last time with the final mouse position, because the timer is already stopped.
         calcPosition(sender)
 
@@ -325,23 +325,23 @@ Public Class Frm_Main
         Debug.Print(usedList)
     End Sub
     Dim CurPs As Integer, TrackY As Integer
-    Dim MovBoll As Boolean
-    Dim MousX As Integer
+    Dim IsMoving As Boolean
+    Dim MouseX As Integer
     ''' <summary>
-    ''' Slides the other favourites aside while one is dragged. dinweizhi is the slot under the
+    ''' Slides the other favourites aside while one is dragged. slotLeft is the slot under the
     ''' dragged icon's left edge. Icons lying between the start slot (CurPs) and that slot move one
-    ''' step of 103 toward the start. For example, dragging from 50 to 262 gives dinweizhi 256, so
+    ''' step of 103 toward the start. For example, dragging from 50 to 262 gives slotLeft 256, so
     ''' the icons at 153 and 256 move to 50 and 153. All others return to their recorded PicLeft.
     ''' </summary>
     Private Sub calcPosition(ByVal sender As PictureBox)
-        Dim dinweizhi As Integer = ((sender.Left - PicLft) \ 103) * 103 + PicLft
-        Dim slct As Boolean = CurPs > dinweizhi
+        Dim slotLeft As Integer = ((sender.Left - PicLft) \ 103) * 103 + PicLft
+        Dim draggedLeft As Boolean = CurPs > slotLeft
         For i As Integer = 0 To Usednum
             ' The dragged icon is the one whose PicLeft equals CurPs. It is never repositioned
             ' here, so it keeps following the mouse.
-            If (PicLeft(i) > CurPs And PicLeft(i) <= dinweizhi) Or (PicLeft(i) < CurPs And PicLeft(i) >= dinweizhi) Then
+            If (PicLeft(i) > CurPs And PicLeft(i) <= slotLeft) Or (PicLeft(i) < CurPs And PicLeft(i) >= slotLeft) Then
                 Debug.Print(PicLeft(i) & "--" & Usednum)
-                If slct Then
+                If draggedLeft Then
                     Pic(i).Left = PicLeft(i) + 103
                 Else
                     Pic(i).Left = PicLeft(i) - 103
@@ -351,7 +351,7 @@ Public Class Frm_Main
             End If
         Next
     End Sub
-    Private Sub Tmr_CalcPostion_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tmr_CalcPostion.Tick
+    Private Sub Tmr_CalcPosition_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tmr_CalcPosition.Tick
         calcPosition(senderTemp)
     End Sub
     Public Pic(6) As PictureBox
@@ -369,25 +369,25 @@ Public Class Frm_Main
         Me.Lab_UserName.Text = "当前用户：" & str
         Me.Lab_UserName.Visible = True
         Me.Lab_PleaseLogin.Visible = False
-        Me.Af.Sava()
+        Me.Af.Save()
         Dim temp As Ctl_SoftRectanglel
         For i As Integer = 0 To Me.FlP_OneType.Controls.Count - 1
             temp = Me.FlP_OneType.Controls(i)
-            ' Authorised tools are marked by id here, while Filtert_All matches by control Name.
+            ' Authorised tools are marked by id here, while Filter_All matches by control Name.
             If AllAllows.IndexOf("<" & temp.soft.id & ">") <> -1 Then
                 temp.Pic_Label.Visible = True
                 temp.Pic_Label.Image = My.Resources.sq
             End If
         Next
-        Filtert_All()
-        Filtert_Main()
+        Filter_All()
+        Filter_Main()
     End Sub
     Private isAll As Boolean
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_AllType_All.Click '点击全部按钮
         But_AllType_All.BackColor = System.Drawing.ColorTranslator.FromHtml("#0FCDCB")
         But_AllType_Allow.BackColor = System.Drawing.ColorTranslator.FromHtml("#27A6AC")
         isAll = True
-        Filtert_All()
+        Filter_All()
         adapt_AllType()
     End Sub
 
@@ -395,14 +395,14 @@ Public Class Frm_Main
         But_AllType_All.BackColor = System.Drawing.ColorTranslator.FromHtml("#27A6AC")
         But_AllType_Allow.BackColor = System.Drawing.ColorTranslator.FromHtml("#0FCDCB")
         isAll = False
-        Filtert_All()
+        Filter_All()
         adapt_AllType()
     End Sub
 
     Private Sub Pic_Track_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_AllType_Track.MouseMove
-        ' MovBoll is shared with the favourites drag. The thumb moves only while its own MouseDown
+        ' IsMoving is shared with the favourites drag. The thumb moves only while its own MouseDown
         ' has set it.
-        If MovBoll Then
+        If IsMoving Then
             Dim tmp = sender.Top - TrackY + e.Y
             If tmp <= TrackTopMax And tmp >= TrackTopMin Then
                 sender.Top = tmp
@@ -413,7 +413,7 @@ Public Class Frm_Main
         End If
     End Sub
     Private Sub Pic_TrackInOne_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_TrackInOne.MouseMove
-        If MovBoll Then
+        If IsMoving Then
             Dim tmp = sender.Top - TrackY + e.Y
             If tmp <= TrackInOneTopMax And tmp >= TrackInOneTopMin Then
                 sender.Top = tmp
@@ -453,7 +453,7 @@ Public Class Frm_Main
         End Select
     End Sub
     Private Sub PictureBox15_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_TrackInOne.MouseUp, Pic_AllType_Track.MouseUp
-        MovBoll = False
+        IsMoving = False
     End Sub
 
     Public Sub adapt_AllType() '任何情况改变后的重新调整
@@ -493,7 +493,7 @@ Public Class Frm_Main
     End Sub
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
-        Af.Sava() '保存信息
+        Af.Save() '保存信息
         Me.Close()
     End Sub
 
@@ -530,7 +530,7 @@ Public Class Frm_Main
             Me.Pic_AllType_Back.Visible = True
             Me.Pnl_AllType.Show()
             Me.Pnl_AllType.BringToFront()
-            Filtert_All()
+            Filter_All()
             adapt_AllType()
             ' Moves the recommendation panel off the 900-wide form instead of hiding it. ShowMe
             ' brings it back at Left 34 on the next Tmr_UI tick.
@@ -557,7 +557,7 @@ Public Class Frm_Main
     Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_AllType_Back.Click
         ' Favourites edited on the manage page are laid out again on the main panel only when
         ' leaving that page.
-        If Me.Pnl_AllType.Visible Then Filtert_Main()
+        If Me.Pnl_AllType.Visible Then Filter_Main()
         Me.Pic_AllType_Back.Visible = False
         Me.Pnl_AllType.Visible = False
         Me.Pnl_OneType.Visible = False
@@ -659,7 +659,7 @@ Public Class Frm_Main
 
     Private Sub PictureBox15_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_TrackInOne.MouseDown, Pic_AllType_Track.MouseDown
         TrackY = e.Y
-        MovBoll = True
+        IsMoving = True
     End Sub
 
     Private Sub PictureBox15_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_TrackInOne.MouseEnter, Pic_AllType_Track.MouseEnter

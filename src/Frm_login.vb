@@ -12,7 +12,7 @@ Public Class Frm_login
     Const SoftID As String = "0"
     Dim m_ptDragStart As Point
     Dim MacCode As String
-    Dim ves As String
+    Dim SoftVersion As String
     Dim platForm As Integer
     Dim isopenWeb As Boolean
     Public ticket As String
@@ -177,15 +177,15 @@ L0:
             senddata = ""
         End If
     End Function
-    Private Sub Login(Username As String, Optional Password As String = "", Optional byFlatForm As Boolean = False)
-        Dim sux As String
+    Private Sub Login(Username As String, Optional Password As String = "", Optional byPlatForm As Boolean = False)
+        Dim reply As String
         Dim url As String
 
-        url = "https://www.softplatform.example/api/softlogin.php?UserName=" & Uri.EscapeDataString(Username) & "&Password=" & Uri.EscapeDataString(Password) & "&step=1&MachineCode=" & MacCode & "&Version=" & ves
+        url = "https://www.softplatform.example/api/softlogin.php?UserName=" & Uri.EscapeDataString(Username) & "&Password=" & Uri.EscapeDataString(Password) & "&step=1&MachineCode=" & MacCode & "&Version=" & SoftVersion
 
-        sux = gethtml(url)
+        reply = gethtml(url)
 
-        Dim retval As String() = Split(sux, "|")
+        Dim retval As String() = Split(reply, "|")
         Select Case retval(0)
             Case "1"
                 Me.Lab_Message.Text = "用户名或密码错误!"
@@ -201,7 +201,7 @@ L0:
 
             Case "7"
                 UserInfo.UserName = Username : UserInfo.PassWord = Password
-                Frm_Main.AllAllows = sux
+                Frm_Main.AllAllows = reply
                 Frm_Main.UserLogin(Username)
                 Password = ""
                 If Me.Chk_RememberPassword.Checked = True Then
@@ -255,10 +255,10 @@ L0:
                 If System.IO.File.Exists(config & "ini.dat") Then
                     configStr = My.Computer.FileSystem.ReadAllText(config & "ini.dat")
 
-                    Dim setp As Array = Split(configStr, "|")
-                    Txt_Username.Text = setp(0)
-                    Txt_Password.Text = setp(1)
-                    Chk_RememberPassword.Checked = setp(2)
+                    Dim fields As Array = Split(configStr, "|")
+                    Txt_Username.Text = fields(0)
+                    Txt_Password.Text = fields(1)
+                    Chk_RememberPassword.Checked = fields(2)
 
                 End If
                 StrRandom &= "&promote=" & Frm_Main.campaign
@@ -286,7 +286,7 @@ L0:
             Me.Invoke(New setImg(AddressOf setPic), New Bitmap(Imgquest.GetResponse.GetResponseStream)) '返回网址的内容  
 
             Do While (True)
-                Me.Invoke(New UpdataState(AddressOf updataWeState), gethtml("http://www.softplatform.example/api/wxsoftcheck.php?ticket=" & StrRandom & "&step=1&MachineCode=" & MacCode & "&Version=" & ves))
+                Me.Invoke(New UpdateState(AddressOf updateWeState), gethtml("http://www.softplatform.example/api/wxsoftcheck.php?ticket=" & StrRandom & "&step=1&MachineCode=" & MacCode & "&Version=" & SoftVersion))
                 Threading.Thread.Sleep(1500)
             Loop
         Catch ex As Exception
@@ -464,9 +464,9 @@ L0:
         Me.Pic_Verification.Image = Bmp '利用窗体控件  
         Me.Lnk_State.Text = "当前为微信扫码登录/注册"
     End Sub
-    Delegate Sub UpdataState(ByVal StrData As String)
-    Private Sub updataWeState(ByVal StrData As String)
-        Debug.Print("UpdataState:Rand-->" & StrRandom & "---" & StrData)
+    Delegate Sub UpdateState(ByVal StrData As String)
+    Private Sub updateWeState(ByVal StrData As String)
+        Debug.Print("UpdateState:Rand-->" & StrRandom & "---" & StrData)
         Dim retval As String() = StrData.Split("|")
         Me.Lnk_State.ForeColor = Color.Beige
         Me.Lnk_State.Enabled = False

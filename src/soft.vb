@@ -18,7 +18,7 @@ Public Class AllSoft
 
     Public Sub New(ByVal Data() As Byte)
         MyBase.New()
-        Call softInput(Data)
+        Call SoftInput(Data)
     End Sub
 
     Public Sub New()
@@ -29,7 +29,7 @@ Public Class AllSoft
         MyBase.New(SerializationInfo, StreamingContext)
     End Sub
 
-    Public Sub Sava()
+    Public Sub Save()
         Dim tmp As String
         tmp = UserName & "|" & Password & "|" & Used(0) & "|" & Used(1) & "|" & Used(2) & "|" & Used(3) & "|" & Used(4) & "|" & Used(5) & "|" & Used(6)
         File.WriteAllBytes(config + "Soft.ym", SoftOutput)
@@ -37,7 +37,7 @@ Public Class AllSoft
 
     End Sub
     Public Sub Read()
-        If File.Exists(config + "Soft.ym") Then Call softInput(File.ReadAllBytes(config + "Soft.ym"))
+        If File.Exists(config + "Soft.ym") Then Call SoftInput(File.ReadAllBytes(config + "Soft.ym"))
         If File.Exists(config + "Soft.ymm") Then
             Dim tmp = Split(New String(System.Text.Encoding.UTF8.GetChars(File.ReadAllBytes(config + "Soft.ymm"))), "|")
             UserName = tmp(0)
@@ -118,7 +118,7 @@ Public Class AllSoft
                 Debug.Print("删除ID:" + CStr(s))
             Next
 
-            Call Me.Sava()
+            Call Me.Save()
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -39,7 +39,7 @@ Public Class SignInTests
         Assert.False(Run(Function() Row(2).Pic_Label.Visible))
         Raise(Frm_Main.Pic_AllType_Back, "Click")
 
-        Run(Sub() Frm_Main.Af.Sava())
+        Run(Sub() Frm_Main.Af.Save())
         Dim saved As New AllSoft
         saved.Read()
         Assert.Equal({"alice", "secret1"}, {saved.UserName, saved.Password})
