@@ -9,7 +9,7 @@ Public Class Ctl_SoftRecommend
     End Sub
 
 
-    Private Sub Ctl_SoftRectanglel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Ctl_SoftRecommend_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         With soft
             Me.Lab_Desc.Text = .des
             Me.Pic_Icon.ImageLocation = .pic

@@ -56,7 +56,7 @@ Public Class Ctl_SoftRectanglel
     Public soft As AllSoft.soft
     Private Btn_Update_Visible As Boolean
 
-    Private Sub But_Option_Click(sender As Object, e As EventArgs) Handles Btn_Option.Click
+    Private Sub Btn_Option_Click(sender As Object, e As EventArgs) Handles Btn_Option.Click
         Action()
     End Sub
 

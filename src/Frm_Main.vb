@@ -153,7 +153,7 @@ Public Class Frm_Main
     End Sub
     Private mutex As System.Threading.Mutex
 
-    Private Sub Form_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_Main_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim flag As Boolean
         ' Single-instance guard on a named mutex. flag is False when another process already owns
         ' the name. The mutex is held in a field so it stays referenced while the form lives.
@@ -247,14 +247,14 @@ Public Class Frm_Main
         Next
         Filter_All()
     End Sub
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles MyBase.MouseDown
+    Private Sub Frm_Main_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles MyBase.MouseDown
         If e.Button = MouseButtons.Left Then
             m_ptDragStart.X = e.X
             m_ptDragStart.Y = e.Y
         End If
     End Sub
 
-    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles MyBase.MouseMove
+    Private Sub Frm_Main_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles MyBase.MouseMove
         ' Moves the borderless form by the mouse offset from the press point. Moves of 1 pixel or
         ' less are ignored.
         If e.Button = MouseButtons.Left Then
@@ -383,7 +383,7 @@ Public Class Frm_Main
         Filter_Main()
     End Sub
     Private isAll As Boolean
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_AllType_All.Click '点击全部按钮
+    Private Sub But_AllType_All_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_AllType_All.Click '点击全部按钮
         But_AllType_All.BackColor = System.Drawing.ColorTranslator.FromHtml("#0FCDCB")
         But_AllType_Allow.BackColor = System.Drawing.ColorTranslator.FromHtml("#27A6AC")
         isAll = True
@@ -391,7 +391,7 @@ Public Class Frm_Main
         adapt_AllType()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_AllType_Allow.Click '点击已授权按钮
+    Private Sub But_AllType_Allow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_AllType_Allow.Click '点击已授权按钮
         But_AllType_All.BackColor = System.Drawing.ColorTranslator.FromHtml("#27A6AC")
         But_AllType_Allow.BackColor = System.Drawing.ColorTranslator.FromHtml("#0FCDCB")
         isAll = False
@@ -399,7 +399,7 @@ Public Class Frm_Main
         adapt_AllType()
     End Sub
 
-    Private Sub Pic_Track_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_AllType_Track.MouseMove
+    Private Sub Pic_AllType_Track_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_AllType_Track.MouseMove
         ' IsMoving is shared with the favourites drag. The thumb moves only while its own MouseDown
         ' has set it.
         If IsMoving Then
@@ -452,7 +452,7 @@ Public Class Frm_Main
                 Me.Pic_外贸软件.Image = My.Resources.waimao
         End Select
     End Sub
-    Private Sub PictureBox15_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_TrackInOne.MouseUp, Pic_AllType_Track.MouseUp
+    Private Sub Pic_Track_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_TrackInOne.MouseUp, Pic_AllType_Track.MouseUp
         IsMoving = False
     End Sub
 
@@ -467,7 +467,7 @@ Public Class Frm_Main
         FlP_OneType.Focus()
     End Sub
 
-    Private Sub Flp_AllSoft_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Flp_AllType.MouseWheel
+    Private Sub Flp_AllType_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Flp_AllType.MouseWheel
         ' AutoScrollPosition reads back a negative Y, so it is subtracted here to move the thumb
         ' down as the list scrolls.
         Pic_AllType_Track.Top = TrackTopMin - (TrackTopMax - TrackTopMin) * Flp_AllType.AutoScrollPosition.Y / (Flp_AllType.VerticalScroll.Maximum - Flp_AllType.Height + 1)
@@ -480,7 +480,7 @@ Public Class Frm_Main
         PictureBox2.Image = My.Resources.zx_1
     End Sub
 
-    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Frm_Main_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         End
     End Sub
 
@@ -506,23 +506,23 @@ Public Class Frm_Main
     End Sub
 
 #Region "标签悬浮变色"
-    Private Sub Label2_MouseEnter(ByVal sender As Label, ByVal e As System.EventArgs) Handles Lab_Head_Join.MouseEnter, Lab_Head_News.MouseEnter, Lab_Head_Site.MouseEnter
+    Private Sub Lab_Head_MouseEnter(ByVal sender As Label, ByVal e As System.EventArgs) Handles Lab_Head_Join.MouseEnter, Lab_Head_News.MouseEnter, Lab_Head_Site.MouseEnter
         sender.ForeColor = Color.Gold
     End Sub
-    Private Sub Label2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_Head_Join.MouseLeave, Lab_Head_News.MouseLeave, Lab_Head_Site.MouseLeave
+    Private Sub Lab_Head_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lab_Head_Join.MouseLeave, Lab_Head_News.MouseLeave, Lab_Head_Site.MouseLeave
         sender.ForeColor = Color.White
     End Sub
 #End Region
 
-    Private Sub PictureBox3_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Login.MouseEnter
+    Private Sub Pic_Login_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Login.MouseEnter
         Pic_Login.Image = My.Resources.lg1
     End Sub
 
-    Private Sub PictureBox3_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Login.MouseLeave
+    Private Sub Pic_Login_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Login.MouseLeave
         Pic_Login.Image = My.Resources.lg_1
     End Sub
 
-    Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Main_goAllType.Click, Lab_Lable_管理常用软件.Click
+    Private Sub Pic_Main_goAllType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Main_goAllType.Click, Lab_Lable_管理常用软件.Click
         ' An empty AllAllows is treated as not signed in, so the login dialog is shown instead.
         If AllAllows = "" Then
             Frm_login.ShowDialog()
@@ -538,23 +538,23 @@ Public Class Frm_Main
         End If
     End Sub
 
-    Private Sub PictureBox4_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Main_goAllType.MouseEnter
+    Private Sub Pic_Main_goAllType_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Main_goAllType.MouseEnter
         Pic_Main_goAllType.Image = My.Resources.jia1
     End Sub
 
-    Private Sub PictureBox4_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Main_goAllType.MouseLeave
+    Private Sub Pic_Main_goAllType_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Main_goAllType.MouseLeave
         Pic_Main_goAllType.Image = My.Resources.jia
     End Sub
 
-    Private Sub Label7_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_Main_goOneType.MouseEnter
+    Private Sub Lab_Main_goOneType_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_Main_goOneType.MouseEnter
         Lab_Main_goOneType.ForeColor = System.Drawing.Color.Beige
     End Sub
 
-    Private Sub Label7_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_Main_goOneType.MouseLeave
+    Private Sub Lab_Main_goOneType_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_Main_goOneType.MouseLeave
         Lab_Main_goOneType.ForeColor = System.Drawing.Color.Yellow
     End Sub
 
-    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_AllType_Back.Click
+    Private Sub Pic_AllType_Back_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_AllType_Back.Click
         ' Favourites edited on the manage page are laid out again on the main panel only when
         ' leaving that page.
         If Me.Pnl_AllType.Visible Then Filter_Main()
@@ -564,15 +564,15 @@ Public Class Frm_Main
         ShowMe()
     End Sub
 
-    Private Sub PictureBox3_MouseEnter1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_AllType_Back.MouseEnter
+    Private Sub Pic_AllType_Back_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_AllType_Back.MouseEnter
         Me.Pic_AllType_Back.Image = My.Resources.fh1
     End Sub
 
-    Private Sub PictureBox3_MouseLeave1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_AllType_Back.MouseLeave
+    Private Sub Pic_AllType_Back_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_AllType_Back.MouseLeave
         Me.Pic_AllType_Back.Image = My.Resources.fanhui
     End Sub
 
-    Private Sub Sub1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_推荐软件.Click
+    Private Sub Pic_推荐软件_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_推荐软件.Click
         For i As Integer = 0 To Me.FlP_OneType.Controls.Count - 1
             ' The recommended view shows every tool whose Text is not "0".
             Me.FlP_OneType.Controls(i).Visible = (Me.FlP_OneType.Controls(i).Text <> "0")
@@ -584,7 +584,7 @@ Public Class Frm_Main
         Me.Pic_营销软件.Image = My.Resources.yx1
         Me.Pic_外贸软件.Image = My.Resources.waimao1
     End Sub
-    Private Sub PictureBox11_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_推荐软件.MouseEnter
+    Private Sub Pic_推荐软件_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_推荐软件.MouseEnter
         ' dingwei holds the selected category button, from 1 (recommended) to 4 (foreign trade).
         ' The selected button keeps its highlighted image while hovered.
         If dingwei <> 1 Then
@@ -592,60 +592,60 @@ Public Class Frm_Main
         End If
     End Sub
 
-    Private Sub PictureBox11_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_推荐软件.MouseLeave
+    Private Sub Pic_推荐软件_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_推荐软件.MouseLeave
         If dingwei <> 1 Then
             Me.Pic_推荐软件.Image = My.Resources.box2
         End If
     End Sub
 
-    Private Sub sub2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_SEO软件.Click
+    Private Sub Pic_SEO软件_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_SEO软件.Click
         SetOneType("SEO类软件")
     End Sub
 
-    Private Sub sub3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_营销软件.Click
+    Private Sub Pic_营销软件_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_营销软件.Click
         SetOneType("营销类软件")
     End Sub
-    Private Sub sub4(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_外贸软件.Click
+    Private Sub Pic_外贸软件_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_外贸软件.Click
         SetOneType("外贸辅助类软件")
     End Sub
     Dim dingwei As Integer
-    Private Sub PictureBox16_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_营销软件.MouseEnter
+    Private Sub Pic_营销软件_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_营销软件.MouseEnter
         If dingwei <> 3 Then
             Me.Pic_营销软件.Image = My.Resources.yx2
         End If
     End Sub
 
-    Private Sub PictureBox14_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_SEO软件.MouseEnter
+    Private Sub Pic_SEO软件_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_SEO软件.MouseEnter
         If dingwei <> 2 Then
             Me.Pic_SEO软件.Image = My.Resources.SEO2
         End If
     End Sub
-    Private Sub PictureBox14_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_SEO软件.MouseLeave
+    Private Sub Pic_SEO软件_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_SEO软件.MouseLeave
         If dingwei <> 2 Then
             Me.Pic_SEO软件.Image = My.Resources.SEO1
         End If
     End Sub
-    Private Sub PictureBox18_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_外贸软件.MouseEnter
+    Private Sub Pic_外贸软件_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_外贸软件.MouseEnter
         If dingwei <> 4 Then
             Me.Pic_外贸软件.Image = My.Resources.waimao2
         End If
     End Sub
-    Private Sub PictureBox18_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_外贸软件.MouseLeave
+    Private Sub Pic_外贸软件_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_外贸软件.MouseLeave
         If dingwei <> 4 Then
             Me.Pic_外贸软件.Image = My.Resources.waimao1
         End If
     End Sub
-    Private Sub PictureBox16_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_营销软件.MouseLeave
+    Private Sub Pic_营销软件_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_营销软件.MouseLeave
         If dingwei <> 3 Then
             Me.Pic_营销软件.Image = My.Resources.yx1
         End If
     End Sub
 
-    Private Sub Label5_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_Lable_管理常用软件.MouseEnter
+    Private Sub Lab_Lable_管理常用软件_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_Lable_管理常用软件.MouseEnter
         Lab_Lable_管理常用软件.ForeColor = System.Drawing.Color.YellowGreen
     End Sub
 
-    Private Sub Label5_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_Lable_管理常用软件.MouseLeave
+    Private Sub Lab_Lable_管理常用软件_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_Lable_管理常用软件.MouseLeave
         Lab_Lable_管理常用软件.ForeColor = System.Drawing.Color.Green
     End Sub
 
@@ -657,16 +657,16 @@ Public Class Frm_Main
         Frm_login.ShowDialog()
     End Sub
 
-    Private Sub PictureBox15_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_TrackInOne.MouseDown, Pic_AllType_Track.MouseDown
+    Private Sub Pic_Track_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_TrackInOne.MouseDown, Pic_AllType_Track.MouseDown
         TrackY = e.Y
         IsMoving = True
     End Sub
 
-    Private Sub PictureBox15_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_TrackInOne.MouseEnter, Pic_AllType_Track.MouseEnter
+    Private Sub Pic_Track_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_TrackInOne.MouseEnter, Pic_AllType_Track.MouseEnter
         sender.Image = My.Resources._2
     End Sub
 
-    Private Sub PictureBox15_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_TrackInOne.MouseLeave, Pic_AllType_Track.MouseLeave
+    Private Sub Pic_Track_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_TrackInOne.MouseLeave, Pic_AllType_Track.MouseLeave
         sender.Image = My.Resources._1
     End Sub
 
@@ -677,7 +677,7 @@ Public Class Frm_Main
     Private Sub ShowMe()
         Me.Tmr_UI.Enabled = True
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tmr_UI.Tick
+    Private Sub Tmr_UI_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tmr_UI.Tick
         Me.Flp_Main_Recommend.Left = 34
         Me.Tmr_UI.Enabled = False
     End Sub
@@ -727,7 +727,7 @@ Public Class Frm_Main
         Me.Tmr_Notice.Enabled = True
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Main_goOneType.Click
+    Private Sub Btn_Main_goOneType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Main_goOneType.Click
         Me.Pic_AllType_Back.Visible = True
         Me.Pnl_OneType.Show()
         adapt_OneType()
@@ -741,11 +741,11 @@ Public Class Frm_Main
         Me.Flp_Main_Recommend.Left = -900
     End Sub
 
-    Private Sub Button1_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Main_goOneType.MouseEnter
+    Private Sub Btn_Main_goOneType_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Main_goOneType.MouseEnter
         Btn_Main_goOneType.ForeColor = Color.Tomato
     End Sub
 
-    Private Sub Button1_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Main_goOneType.MouseLeave
+    Private Sub Btn_Main_goOneType_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Main_goOneType.MouseLeave
         Btn_Main_goOneType.ForeColor = Color.Teal
     End Sub
 

@@ -33,7 +33,7 @@ Public Class Frm_MsgBox
     Private Declare Function DeleteObject Lib "gdi32" (ByVal hObject As Integer) As Integer
     Const GCL_STYLE As Integer = -26
     Const CS_DROPSHADOW As Integer = &H20000
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_MsgBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' This changes the window class style, not just this window, so every window of the same
         ' class gets the shadow.
         SetClassLong(Me.Handle, GCL_STYLE, GetClassLong(Me.Handle, GCL_STYLE) Or CS_DROPSHADOW)
@@ -43,14 +43,14 @@ Public Class Frm_MsgBox
         Me.Top = Frm_Main.Top + (Frm_Main.Height - Me.Height) \ 2
     End Sub
 
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub Frm_MsgBox_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Me.m_ptDragStart.X = e.X
             Me.m_ptDragStart.Y = e.Y
         End If
     End Sub
 
-    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub Frm_MsgBox_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Dim ptNewLocation As Point = Me.Location
             ' e.X and e.Y are relative to the form. Moving by the offset from the press point

@@ -312,7 +312,7 @@ L0:
 
         End Try
     End Sub
-    Private Sub LinkLabel_LinkClicked(ByVal sender As System.Windows.Forms.LinkLabel, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Lnk_State.LinkClicked
+    Private Sub Lnk_State_LinkClicked(ByVal sender As System.Windows.Forms.LinkLabel, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Lnk_State.LinkClicked
 
         Process.Start(sender.Tag)
     End Sub
@@ -322,13 +322,13 @@ L0:
     Private Sub Frm_Login_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Frm_Main.BringToFront()
     End Sub
-    Private Sub Form1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub Frm_login_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             m_ptDragStart.X = e.X
             m_ptDragStart.Y = e.Y
         End If
     End Sub
-    Private Sub Form1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub Frm_login_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Dim pt As Point = Me.Location
             Dim int_X As Integer = e.X - m_ptDragStart.X
@@ -339,65 +339,65 @@ L0:
         End If
     End Sub
 
-    Private Sub PictureBox2_Click(sender As System.Object, e As System.EventArgs) Handles Pic_Close.Click
+    Private Sub Pic_Close_Click(sender As System.Object, e As System.EventArgs) Handles Pic_Close.Click
         Me.Close()
     End Sub
-    Private Sub PictureBox1_Click(sender As System.Object, e As System.EventArgs) Handles Pic_MinSize.Click
+    Private Sub Pic_MinSize_Click(sender As System.Object, e As System.EventArgs) Handles Pic_MinSize.Click
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
-    Private Sub PictureBox2_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Pic_Close.MouseEnter
+    Private Sub Pic_Close_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Pic_Close.MouseEnter
 
         Me.Pic_Close.Image = My.Resources.guanb1
 
     End Sub
 
-    Private Sub PictureBox2_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Pic_Close.MouseLeave
+    Private Sub Pic_Close_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Pic_Close.MouseLeave
         Me.Pic_Close.Image = My.Resources.guanb
     End Sub
 
-    Private Sub PictureBox1_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Pic_MinSize.MouseEnter
+    Private Sub Pic_MinSize_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Pic_MinSize.MouseEnter
         Me.Pic_MinSize.Image = My.Resources.zuix1
     End Sub
 
-    Private Sub PictureBox1_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Pic_MinSize.MouseLeave
+    Private Sub Pic_MinSize_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Pic_MinSize.MouseLeave
         Me.Pic_MinSize.Image = My.Resources.zuix
     End Sub
 
-    Private Sub Label2_MouseDown(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Lab_Link_RegisteWc.MouseDown
+    Private Sub Lab_Link_RegisteWc_MouseDown(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Lab_Link_RegisteWc.MouseDown
 
     End Sub
-    Private Sub Label2_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Lab_Link_RegisteWc.MouseEnter
+    Private Sub Lab_Link_RegisteWc_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Lab_Link_RegisteWc.MouseEnter
         Me.Lab_Link_RegisteWc.ForeColor = System.Drawing.Color.Green
     End Sub
     
-    Private Sub Label2_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Lab_Link_RegisteWc.MouseLeave
+    Private Sub Lab_Link_RegisteWc_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Lab_Link_RegisteWc.MouseLeave
         Me.Lab_Link_RegisteWc.ForeColor = System.Drawing.Color.LightSeaGreen
     End Sub
-    Private Sub PictureBox3_Click(sender As System.Object, e As System.EventArgs) Handles Pic_ChangeWc.Click
+    Private Sub Pic_ChangeWc_Click(sender As System.Object, e As System.EventArgs) Handles Pic_ChangeWc.Click
         Pnl_Account.Visible = True
         Pnl_WeChat.Visible = False
     End Sub
-    Private Sub PictureBox3_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Pic_ChangeWc.MouseEnter
+    Private Sub Pic_ChangeWc_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Pic_ChangeWc.MouseEnter
         Me.Pic_ChangeWc.Image = My.Resources.ddl2
     End Sub
     
-    Private Sub PictureBox3_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Pic_ChangeWc.MouseLeave
+    Private Sub Pic_ChangeWc_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Pic_ChangeWc.MouseLeave
         Me.Pic_ChangeWc.Image = My.Resources.ddl
     End Sub
    
-    Private Sub PictureBox5_Click(sender As System.Object, e As System.EventArgs) Handles Pic_ChangeAc.Click
+    Private Sub Pic_ChangeAc_Click(sender As System.Object, e As System.EventArgs) Handles Pic_ChangeAc.Click
         Pnl_WeChat.Visible = Pnl_Account.Visible
         Pnl_Account.Visible = Not Pnl_Account.Visible
     End Sub
-    Private Sub PictureBox5_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Pic_ChangeAc.MouseEnter
+    Private Sub Pic_ChangeAc_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Pic_ChangeAc.MouseEnter
         Me.Pic_ChangeAc.Image = My.Resources.saoma2
     End Sub
     
-    Private Sub PictureBox5_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Pic_ChangeAc.MouseLeave
+    Private Sub Pic_ChangeAc_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Pic_ChangeAc.MouseLeave
         Me.Pic_ChangeAc.Image = My.Resources.saoma
     End Sub
-    Private Sub pswd_GotFocus(sender As System.Windows.Forms.TextBox, e As System.EventArgs) Handles Txt_Password.GotFocus
+    Private Sub Txt_Password_GotFocus(sender As System.Windows.Forms.TextBox, e As System.EventArgs) Handles Txt_Password.GotFocus
         If sender.Text = "请输入密码" Then
             sender.Text = ""
             sender.ForeColor = System.Drawing.Color.Black
@@ -408,14 +408,14 @@ L0:
         End If
     End Sub
 
-    Private Sub pswd_LostFocus(sender As System.Windows.Forms.TextBox, e As System.EventArgs) Handles Txt_Password.LostFocus
+    Private Sub Txt_Password_LostFocus(sender As System.Windows.Forms.TextBox, e As System.EventArgs) Handles Txt_Password.LostFocus
         If sender.Text = "" Then
             sender.PasswordChar = Nothing
             sender.ForeColor = System.Drawing.Color.Gray
             sender.Text = "请输入密码"
         End If
     End Sub
-    Private Sub username_GotFocus(sender As System.Windows.Forms.TextBox, e As System.EventArgs) Handles Txt_Username.GotFocus
+    Private Sub Txt_Username_GotFocus(sender As System.Windows.Forms.TextBox, e As System.EventArgs) Handles Txt_Username.GotFocus
         If sender.Text = "请输入用户名" Then
             sender.Text = ""
         Else
@@ -425,36 +425,36 @@ L0:
         End If
     End Sub
 
-    Private Sub username_LostFocus(sender As System.Windows.Forms.TextBox, e As System.EventArgs) Handles Txt_Username.LostFocus
+    Private Sub Txt_Username_LostFocus(sender As System.Windows.Forms.TextBox, e As System.EventArgs) Handles Txt_Username.LostFocus
         If sender.Text = "" Then
             sender.PasswordChar = Nothing
             sender.ForeColor = System.Drawing.Color.Gray
             sender.Text = "请输入用户名"
         End If
     End Sub
-    Private Sub PictureBox4_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Pic_Login.MouseEnter
+    Private Sub Pic_Login_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Pic_Login.MouseEnter
         Me.Pic_Login.Image = My.Resources.login2
     End Sub
-    Private Sub PictureBox4_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Pic_Login.MouseLeave
+    Private Sub Pic_Login_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Pic_Login.MouseLeave
         Me.Pic_Login.Image = My.Resources.login
     End Sub
-    Private Sub Label5_Click(sender As System.Object, e As System.EventArgs) Handles Lab_Link_RegisteAc.Click, Lab_Link_RegisteWc.Click
+    Private Sub Lab_Link_Registe_Click(sender As System.Object, e As System.EventArgs) Handles Lab_Link_RegisteAc.Click, Lab_Link_RegisteWc.Click
         openWeb("r")
     End Sub
-    Private Sub Label5_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Lab_Link_RegisteAc.MouseEnter
+    Private Sub Lab_Link_RegisteAc_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Lab_Link_RegisteAc.MouseEnter
         Me.Lab_Link_RegisteAc.ForeColor = System.Drawing.Color.Green
     End Sub
-    Private Sub Label5_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Lab_Link_RegisteAc.MouseLeave
+    Private Sub Lab_Link_RegisteAc_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Lab_Link_RegisteAc.MouseLeave
         Me.Lab_Link_RegisteAc.ForeColor = System.Drawing.Color.LightSeaGreen
     End Sub
-    Private Sub Label4_Click(sender As System.Object, e As System.EventArgs) Handles Lab_ForgetPassword.Click
+    Private Sub Lab_ForgetPassword_Click(sender As System.Object, e As System.EventArgs) Handles Lab_ForgetPassword.Click
         Process.Start("http://www.softplatform.example/renewpsw.php")
     End Sub
-    Private Sub Label4_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Lab_ForgetPassword.MouseEnter
+    Private Sub Lab_ForgetPassword_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Lab_ForgetPassword.MouseEnter
         Me.Lab_ForgetPassword.ForeColor = System.Drawing.Color.LightSeaGreen
     End Sub
     
-    Private Sub Label4_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Lab_ForgetPassword.MouseLeave
+    Private Sub Lab_ForgetPassword_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Lab_ForgetPassword.MouseLeave
         Me.Lab_ForgetPassword.ForeColor = System.Drawing.Color.DimGray
     End Sub
 
