@@ -233,7 +233,7 @@ Public Class Frm_Main
     ''' name, so both the icon and its delete button must stay named with a trailing digit 0 to 6.
     ''' </summary>
     Private Sub Pic_Used_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim m As Integer = CInt(sender.name.replace("Pic_Used", "").ToString.Replace("Pic_sub", ""))
+        Dim m As Integer = CInt(sender.name.replace("Pic_Used", "").Replace("Pic_sub", ""))
         Dim IsMove As Boolean = False
         For i As Integer = 0 To 6
             If i = m Then IsMove = True

@@ -145,8 +145,7 @@ L0:
         Dim s
         Dim postDataBytes() As Byte = System.Text.Encoding.ASCII.GetBytes(postData)
 
-        Dim uril As String = url
-        Dim httpWebRequestObject As HttpWebRequest = CType(WebRequest.Create(New Uri(uril)), HttpWebRequest)
+        Dim httpWebRequestObject As HttpWebRequest = CType(WebRequest.Create(New Uri(url)), HttpWebRequest)
         httpWebRequestObject.Referer = refer
         httpWebRequestObject.Timeout = 300000
         httpWebRequestObject.UserAgent = "Mozilla/5.0 (compatible; MSIE 9.0; Windows NT 6.1; WOW64; Trident/5.0)"
@@ -242,13 +241,11 @@ L0:
 
 
             If Command().Length <> 0 Then
-                If InStr(Command().ToString, "||") Then
-                    Dim MyStr As String = Command().ToString
-
-                    Dim Comm As String() = MyStr.Split(New String() {"||"}, StringSplitOptions.None)
+                If InStr(Command(), "||") Then
+                    Dim Comm As String() = Command().Split(New String() {"||"}, StringSplitOptions.None)
                     Login(Comm(0), Comm(1), True)
                 Else
-                    Login(Command().ToString)
+                    Login(Command())
                 End If
             Else
 

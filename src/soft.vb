@@ -33,13 +33,13 @@ Public Class AllSoft
         Dim tmp As String
         tmp = UserName & "|" & Password & "|" & Used(0) & "|" & Used(1) & "|" & Used(2) & "|" & Used(3) & "|" & Used(4) & "|" & Used(5) & "|" & Used(6)
         File.WriteAllBytes(config + "Soft.ym", SoftOutput)
-        File.WriteAllBytes(config + "Soft.ymm", System.Text.Encoding.UTF8.GetBytes(tmp))
+        File.WriteAllBytes(config + "Soft.ymm", Encoding.UTF8.GetBytes(tmp))
 
     End Sub
     Public Sub Read()
         If File.Exists(config + "Soft.ym") Then Call SoftInput(File.ReadAllBytes(config + "Soft.ym"))
         If File.Exists(config + "Soft.ymm") Then
-            Dim tmp = Split(New String(System.Text.Encoding.UTF8.GetChars(File.ReadAllBytes(config + "Soft.ymm"))), "|")
+            Dim tmp = Split(Encoding.UTF8.GetString(File.ReadAllBytes(config + "Soft.ymm")), "|")
             UserName = tmp(0)
             Password = tmp(1)
             Used(0) = CInt(tmp(2))
@@ -146,8 +146,7 @@ Public Class AllSoft
 
         memoryStream.Write(arrBytes, 0, arrBytes.Length)
         memoryStream.Seek(0, SeekOrigin.Begin)
-        Dim obj As Object = binaryFormatter.Deserialize(memoryStream)
-        Return obj
+        Return binaryFormatter.Deserialize(memoryStream)
     End Function
 
 
