@@ -65,14 +65,14 @@ Public Class Ctl_SoftRectanglel
 
         Debug.Print("按键名" & Btn_Option.Text & "现存" & soft.Myversion)
 
-        Dim FreeDowning As Boolean = False
+        Dim Downloading As Boolean = False
 
         Select Case Btn_Option.Text
             Case "下载"
-                FreeDowning = True
+                Downloading = True
                 Download()
             Case "运行"
-                FreeDowning = False
+                Downloading = False
                 If Frm_Main.AllAllows = "" Then
                     Frm_login.ShowDialog()
                 ElseIf Frm_Main.AllAllows.IndexOf("<" & soft.id & ">") <> -1 Or soft.isfree = "yes" Then
@@ -88,14 +88,14 @@ Public Class Ctl_SoftRectanglel
                 End If
 
             Case "暂停"
-                FreeDowning = False
+                Downloading = False
                 myWebClient.Dispose()
                 Pic_Progress.Visible = False
                 Btn_Option.Text = "下载"
                 Btn_Update.Visible = (soft.Myversion <> soft.version)
         End Select
 
-        Return FreeDowning
+        Return Downloading
 
     End Function
 
