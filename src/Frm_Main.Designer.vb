@@ -25,8 +25,8 @@ Partial Class Frm_Main
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_Main))
         Me.Lab_Main_Message = New System.Windows.Forms.Label()
-        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.PictureBox2 = New System.Windows.Forms.PictureBox()
+        Me.Pic_Close = New System.Windows.Forms.PictureBox()
+        Me.Pic_MinSize = New System.Windows.Forms.PictureBox()
         Me.Pic_Login = New System.Windows.Forms.PictureBox()
         Me.Pic_Main_goAllType = New System.Windows.Forms.PictureBox()
         Me.Lab_Main_Recommend = New System.Windows.Forms.Label()
@@ -80,8 +80,8 @@ Partial Class Frm_Main
         Me.Tmr_Notice = New System.Windows.Forms.Timer(Me.components)
         Me.Btn_Main_goOneType = New System.Windows.Forms.Button()
         Me.Lab_Tap = New System.Windows.Forms.Label()
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Pic_Close, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Pic_MinSize, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Pic_Login, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Pic_Main_goAllType, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Pnl_OneType.SuspendLayout()
@@ -127,25 +127,25 @@ Partial Class Frm_Main
         Me.Lab_Main_Message.Tag = "http://www.softhub.example/"
         Me.Lab_Main_Message.Text = "norvato"
         '
-        'PictureBox1
+        'Pic_Close
         '
-        Me.PictureBox1.Image = Global.norvato.My.Resources.Resources.gb
-        Me.PictureBox1.Location = New System.Drawing.Point(876, 0)
-        Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(23, 22)
-        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox1.TabIndex = 1
-        Me.PictureBox1.TabStop = False
+        Me.Pic_Close.Image = Global.norvato.My.Resources.Resources.gb
+        Me.Pic_Close.Location = New System.Drawing.Point(876, 0)
+        Me.Pic_Close.Name = "Pic_Close"
+        Me.Pic_Close.Size = New System.Drawing.Size(23, 22)
+        Me.Pic_Close.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.Pic_Close.TabIndex = 1
+        Me.Pic_Close.TabStop = False
         '
-        'PictureBox2
+        'Pic_MinSize
         '
-        Me.PictureBox2.Image = Global.norvato.My.Resources.Resources.zx
-        Me.PictureBox2.Location = New System.Drawing.Point(853, 0)
-        Me.PictureBox2.Name = "PictureBox2"
-        Me.PictureBox2.Size = New System.Drawing.Size(21, 22)
-        Me.PictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox2.TabIndex = 2
-        Me.PictureBox2.TabStop = False
+        Me.Pic_MinSize.Image = Global.norvato.My.Resources.Resources.zx
+        Me.Pic_MinSize.Location = New System.Drawing.Point(853, 0)
+        Me.Pic_MinSize.Name = "Pic_MinSize"
+        Me.Pic_MinSize.Size = New System.Drawing.Size(21, 22)
+        Me.Pic_MinSize.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.Pic_MinSize.TabIndex = 2
+        Me.Pic_MinSize.TabStop = False
         '
         'Pic_Login
         '
@@ -780,8 +780,8 @@ Partial Class Frm_Main
         Me.Controls.Add(Me.Lab_Main_goOneType)
         Me.Controls.Add(Me.Lab_Main_Recommend)
         Me.Controls.Add(Me.Pic_Login)
-        Me.Controls.Add(Me.PictureBox2)
-        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.Pic_MinSize)
+        Me.Controls.Add(Me.Pic_Close)
         Me.Controls.Add(Me.Lab_Main_Message)
         Me.Controls.Add(Me.Flp_Main_Recommend)
         Me.Controls.Add(Me.Pnl_Main_Used)
@@ -793,8 +793,8 @@ Partial Class Frm_Main
         Me.Name = "Frm_Main"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "norvato"
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Pic_Close, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Pic_MinSize, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Pic_Login, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Pic_Main_goAllType, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Pnl_OneType.ResumeLayout(False)
@@ -833,8 +833,8 @@ Partial Class Frm_Main
 
     End Sub
     Friend WithEvents Lab_Main_Message As System.Windows.Forms.Label
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Close As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_MinSize As System.Windows.Forms.PictureBox
     Friend WithEvents Pic_Login As System.Windows.Forms.PictureBox
     Friend WithEvents Pic_Main_goAllType As System.Windows.Forms.PictureBox
     Friend WithEvents Lab_Main_Recommend As System.Windows.Forms.Label

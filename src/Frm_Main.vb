@@ -476,33 +476,33 @@ Public Class Frm_Main
     Private Sub FlP_OneType_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles FlP_OneType.MouseWheel
         Pic_TrackInOne.Top = TrackInOneTopMin - (TrackInOneTopMax - TrackInOneTopMin) * FlP_OneType.AutoScrollPosition.Y / (FlP_OneType.VerticalScroll.Maximum - FlP_OneType.Height + 1)
     End Sub
-    Private Sub PictureBox2_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.MouseEnter
-        PictureBox2.Image = My.Resources.zx_1
+    Private Sub Pic_MinSize_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_MinSize.MouseEnter
+        Pic_MinSize.Image = My.Resources.zx_1
     End Sub
 
     Private Sub Frm_Main_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         End
     End Sub
 
-    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
+    Private Sub Pic_MinSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_MinSize.Click
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
-    Private Sub PictureBox2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.MouseLeave
-        PictureBox2.Image = My.Resources.zx
+    Private Sub Pic_MinSize_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_MinSize.MouseLeave
+        Pic_MinSize.Image = My.Resources.zx
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+    Private Sub Pic_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Close.Click
         Af.Save() '保存信息
         Me.Close()
     End Sub
 
-    Private Sub PictureBox1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseEnter
-        PictureBox1.Image = My.Resources.gb_1
+    Private Sub Pic_Close_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pic_Close.MouseEnter
+        Pic_Close.Image = My.Resources.gb_1
     End Sub
 
-    Private Sub PictureBox1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseLeave
-        PictureBox1.Image = My.Resources.gb
+    Private Sub Pic_Close_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pic_Close.MouseLeave
+        Pic_Close.Image = My.Resources.gb
     End Sub
 
 #Region "标签悬浮变色"

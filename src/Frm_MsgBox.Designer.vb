@@ -23,44 +23,44 @@ Partial Class Frm_MsgBox
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_MsgBox))
-        Me.Label3 = New System.Windows.Forms.Label()
-        Me.PictureBox2 = New System.Windows.Forms.PictureBox()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Lab_Caption = New System.Windows.Forms.Label()
+        Me.Pic_Close = New System.Windows.Forms.PictureBox()
+        Me.Lab_Message = New System.Windows.Forms.Label()
         Me.But_All = New System.Windows.Forms.Button()
-        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Pic_Close, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'Label3
+        'Lab_Caption
         '
-        Me.Label3.AutoSize = True
-        Me.Label3.Font = New System.Drawing.Font("微软雅黑", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.Label3.Location = New System.Drawing.Point(141, 30)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(54, 28)
-        Me.Label3.TabIndex = 3
-        Me.Label3.Text = "提示"
+        Me.Lab_Caption.AutoSize = True
+        Me.Lab_Caption.Font = New System.Drawing.Font("微软雅黑", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Lab_Caption.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.Lab_Caption.Location = New System.Drawing.Point(141, 30)
+        Me.Lab_Caption.Name = "Lab_Caption"
+        Me.Lab_Caption.Size = New System.Drawing.Size(54, 28)
+        Me.Lab_Caption.TabIndex = 3
+        Me.Lab_Caption.Text = "提示"
         '
-        'PictureBox2
+        'Pic_Close
         '
-        Me.PictureBox2.Image = My.Resources.Resources.guanb
-        Me.PictureBox2.Location = New System.Drawing.Point(316, 5)
-        Me.PictureBox2.Name = "PictureBox2"
-        Me.PictureBox2.Size = New System.Drawing.Size(20, 20)
-        Me.PictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
-        Me.PictureBox2.TabIndex = 2
-        Me.PictureBox2.TabStop = False
+        Me.Pic_Close.Image = My.Resources.Resources.guanb
+        Me.Pic_Close.Location = New System.Drawing.Point(316, 5)
+        Me.Pic_Close.Name = "Pic_Close"
+        Me.Pic_Close.Size = New System.Drawing.Size(20, 20)
+        Me.Pic_Close.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.Pic_Close.TabIndex = 2
+        Me.Pic_Close.TabStop = False
         '
-        'Label1
+        'Lab_Message
         '
-        Me.Label1.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.Label1.ForeColor = System.Drawing.Color.Gray
-        Me.Label1.Location = New System.Drawing.Point(0, 58)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(328, 54)
-        Me.Label1.TabIndex = 4
-        Me.Label1.Text = "您需要购买该软件授权才可运行!"
-        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Lab_Message.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Lab_Message.ForeColor = System.Drawing.Color.Gray
+        Me.Lab_Message.Location = New System.Drawing.Point(0, 58)
+        Me.Lab_Message.Name = "Lab_Message"
+        Me.Lab_Message.Size = New System.Drawing.Size(328, 54)
+        Me.Lab_Message.TabIndex = 4
+        Me.Lab_Message.Text = "您需要购买该软件授权才可运行!"
+        Me.Lab_Message.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'But_All
         '
@@ -84,9 +84,9 @@ Partial Class Frm_MsgBox
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(340, 181)
         Me.Controls.Add(Me.But_All)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.PictureBox2)
+        Me.Controls.Add(Me.Lab_Message)
+        Me.Controls.Add(Me.Lab_Caption)
+        Me.Controls.Add(Me.Pic_Close)
         Me.Font = New System.Drawing.Font("微软雅黑", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -94,14 +94,14 @@ Partial Class Frm_MsgBox
         Me.Name = "Frm_MsgBox"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "提示"
-        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Pic_Close, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
-    Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Pic_Close As System.Windows.Forms.PictureBox
+    Friend WithEvents Lab_Caption As System.Windows.Forms.Label
+    Friend WithEvents Lab_Message As System.Windows.Forms.Label
     Friend WithEvents But_All As System.Windows.Forms.Button
 
 End Class

@@ -10,7 +10,7 @@ Public Class Frm_MsgBox
     ''' </summary>
     Public Shadows Sub Show(ByVal info As String, ByVal btnName As String, ByVal doEvent As DelegateA)
 
-        Me.Label1.Text = info
+        Me.Lab_Message.Text = info
         Me.But_All.Text = btnName
         Me.doEvent = doEvent
         ' FormClosing turns Frm_Main back on, so every way of closing (the button or the close
@@ -63,7 +63,7 @@ Public Class Frm_MsgBox
         End If
     End Sub
 
-    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
+    Private Sub Pic_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Close.Click
         Me.Close()
     End Sub
 
@@ -71,12 +71,12 @@ Public Class Frm_MsgBox
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
-    Private Sub PictureBox2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox2.MouseEnter
-        Me.PictureBox2.Image = My.Resources.guanb1
+    Private Sub Pic_Close_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pic_Close.MouseEnter
+        Me.Pic_Close.Image = My.Resources.guanb1
     End Sub
 
-    Private Sub PictureBox2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox2.MouseLeave
-        Me.PictureBox2.Image = My.Resources.guanb
+    Private Sub Pic_Close_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pic_Close.MouseLeave
+        Me.Pic_Close.Image = My.Resources.guanb
     End Sub
 
  

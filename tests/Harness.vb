@@ -113,7 +113,7 @@ Public Module Harness
     End Function
 
     Public Function OpenMessageBox() As String
-        Return Run(Function() If(Global.norvato.My.MyProject.Forms.Frm_MsgBox.Visible, Global.norvato.My.MyProject.Forms.Frm_MsgBox.Label1.Text, Nothing))
+        Return Run(Function() If(Global.norvato.My.MyProject.Forms.Frm_MsgBox.Visible, Global.norvato.My.MyProject.Forms.Frm_MsgBox.Lab_Message.Text, Nothing))
     End Function
 
     Public Sub CloseMessageBox()

@@ -53,7 +53,7 @@ Public Class WindowTests
                           Global.norvato.My.MyProject.Forms.Frm_MsgBox.Show("信息", "按钮", Sub() ran = Frm_Main.Enabled = False)
                           Return Global.norvato.My.MyProject.Forms.Frm_MsgBox
                       End Function)
-        Assert.Equal({"信息", "按钮", "False"}, Run(Function() {box.Label1.Text, box.But_All.Text, CStr(Frm_Main.Enabled)}))
+        Assert.Equal({"信息", "按钮", "False"}, Run(Function() {box.Lab_Message.Text, box.But_All.Text, CStr(Frm_Main.Enabled)}))
         Assert.Equal(Run(Function() Frm_Main.Left + (Frm_Main.Width - box.Width) \ 2), Run(Function() box.Left))
         Raise(box.But_All, "Click")
         Assert.True(ran)
