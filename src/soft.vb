@@ -115,6 +115,8 @@ Public Class AllSoft
             Next
             For Each s In deletesoft
                 Me.Remove(s)
+                Dim k As Integer = Array.IndexOf(Used, s) 'a favourite of it leaves too; later ones move up
+                If k >= 0 Then Array.Copy(Used, k + 1, Used, k, 6 - k) : Used(6) = 0
                 Debug.Print("删除ID:" + CStr(s))
             Next
 

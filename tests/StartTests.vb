@@ -23,6 +23,8 @@ Public Class StartTests
         known.Myversion = "1.0"
         Dim gone As New AllSoft.soft("99||旧工具||1.0||link||SEO类软件||no||d||pic||no||no", af)
         af.Used(0) = 3
+        af.Used(1) = 99 ' its tool has left the list
+        af.Used(2) = 5
         af.UserName = "王五"
         Assert.True(af.GetDataPro())
         Assert.Equal("20170301", af.platFormVersion)
@@ -39,7 +41,7 @@ Public Class StartTests
         back.Read()
         Assert.Equal(8, back.Count)
         Assert.Equal("1.0", CType(back(1), AllSoft.soft).Myversion)
-        Assert.Equal(3, back.Used(0))
+        Assert.Equal({3, 5, 0, 0, 0, 0, 0}, back.Used)
         Assert.Equal("王五", back.UserName)
     End Sub
 
