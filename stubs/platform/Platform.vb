@@ -94,7 +94,7 @@ Public Class Platform
                 End SyncLock
                 Dim data As Byte() = If(TypeOf answer Is String, Encoding.UTF8.GetBytes(CStr(answer)), CType(answer, Byte()))
                 Dim reply = Encoding.ASCII.GetBytes(If(answer Is Nothing, "HTTP/1.1 404 Not Found", "HTTP/1.1 200 OK") & vbCrLf &
-                    "Content-Length: " & If(data Is Nothing, 0, data.Length) & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                    "Content-Length: " & If(data Is Nothing, 0, data.Length) & vbCrLf & "Connection: close" & vbCrLf & "Proxy-Connection: close" & vbCrLf & vbCrLf)
                 s.Write(reply, 0, reply.Length)
                 If data IsNot Nothing Then s.Write(data, 0, data.Length)
                 s.Flush()
